@@ -84,6 +84,7 @@ Public Class FrmSetup
         ' header text is left unchanged.
         If TmpTesta = "" Then
         Else
+            MyMsg = TmpTesta
             FrmMain.LblIntestazione.Text = TmpTesta
         End If
         Me.Show()

@@ -107,9 +107,9 @@ Module Module1
         'Mostra Messaggio Intestazione e Modifica
         Dim TxtMsg As String
         TxtMsg = InputBox("Inserisci il messaggio da visualizzare.", "MESSAGGIO INTESTAZIONE", FrmMain.LblIntestazione.Text)
-        ' Cancel returns "", so the header is left unchanged and cannot be set to empty. Only the
-        ' label changes; MyMsg keeps its value.
-        If Not TxtMsg = "" Then FrmMain.LblIntestazione.Text = TxtMsg
+        ' Cancel returns "", so the header is left unchanged and cannot be set to empty. MyMsg
+        ' changes with the label, since FrmMain_Paint sets the label from it.
+        If Not TxtMsg = "" Then MyMsg = TxtMsg : FrmMain.LblIntestazione.Text = TxtMsg
 
     End Sub
 
@@ -267,7 +267,7 @@ Module Module1
                     Case 12
                         'Carattere dei Comandi Testuali
                         Impostazione = Mid(Impostazione, Impostazione.IndexOf(": ") + 3, Impostazione.Length)
-                        EstraiDatiCarattere(Impostazione, FrmMain.LblDataOra)
+                        EstraiDatiCarattere(Impostazione, FrmMain.CmdAiuto)
                         'Applica Carattere
                         For Each TmpCtrl2 As Object In FrmMain.PanelCmd.Controls           'Scansiona controlli per trovare i Pulsanti
                             If TypeOf TmpCtrl2 Is Button Then
@@ -433,7 +433,7 @@ Errore:
         ' The size is parsed with CSng. The whole-number sizes written on save convert directly.
         TmpObj1.Font = New Font(TmpVar1, CSng(Mid(CStr(TmpCar), 1, TmpPosy1)))
         ' TmpVar2 keeps the font with only name and size, and serves as the base for the style
-        ' flags below.
+        ' flags below; italic is added to the style already set, so bold stays.
         Dim TmpVar2 As Font = CType(TmpObj1.font, Font)      'Nuova Variabile Temporanea
 
         TmpCar = TmpCar.Remove(0, TmpPosy1 + 1)
@@ -444,7 +444,7 @@ Errore:
         TmpCar = TmpCar.Remove(0, TmpPosy1 + 1)
         TmpPosy1 = CShort(InStr(CStr(TmpCar), "|") - 1)
         TmpVar1 = Mid(CStr(TmpCar), 1, TmpPosy1)
-        If CBool(TmpVar1) Then TmpObj1.Font = New Font(TmpVar2, FontStyle.Italic)
+        If CBool(TmpVar1) Then TmpObj1.Font = New Font(TmpVar2, TmpObj1.Font.Style Or FontStyle.Italic)
 
         TmpCar = TmpCar.Remove(0, TmpPosy1 + 1)
         TmpPosy1 = CShort(InStr(CStr(TmpCar), "|") - 1)
