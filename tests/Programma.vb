@@ -1,9 +1,9 @@
 ''' <summary>
 ''' Starts the program behind FrmMain's expiry check and runs each test on its thread. FrmMain's
 ''' Load refuses today, so the default FrmMain is shown with that handler detached, after running
-''' what Load runs past its check (CreaTabellone, ImpostazioniIniziali). The default forms are per
-''' thread, so they all live on one thread with a message loop, where a timer answers the modal
-''' dialogs that the program opens.
+''' what Load runs past its check (CreaTabellone, ImpostazioniIniziali). The forms and Module1's
+''' state are shared by all the tests, so they live on one thread with a message loop, where a
+''' timer answers the modal dialogs that the program opens.
 ''' </summary>
 Friend Module Programma
     Private Contesto As SynchronizationContext
