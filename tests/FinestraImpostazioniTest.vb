@@ -37,7 +37,7 @@ Public Class FinestraImpostazioniTest
                    Assert.Equal("- Smorfia Napoletana", TmpSmorfia(0))
                    Finestra.SmorfiaIta.PerformClick()
                    Assert.Equal("- Smorfia Italiana", TmpSmorfia(0))
-                   AltroPercorso(False, Sub(Servizio) Finestra.SmorfiaNap.PerformClick())
+                   AltroPercorso(False, Sub() Finestra.SmorfiaNap.PerformClick())
                    Assert.Equal({"SCELTA SMORFIA"}, Visti)
                    Assert.Equal("- Smorfia Italiana", TmpSmorfia(0))
                End Sub)
@@ -49,7 +49,7 @@ Public Class FinestraImpostazioniTest
                    Dim Principale = Maschere.FrmMain
                    Principale.Button1.PerformClick()
                    Dim Finestra = Maschere.FrmSetup
-                   AltroPercorso(True, Sub(Servizio)
+                   AltroPercorso(True, Sub()
                                            Principale.LblIntestazione.Text = "Riga uno" & vbCr & "Riga due"
                                            Principale.LblIntestazione.Font = New Font(FontFamily.GenericSansSerif, 16, FontStyle.Bold Or FontStyle.Italic)
                                            Principale.Tabellone.BackColor = Color.Olive

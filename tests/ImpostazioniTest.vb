@@ -17,17 +17,14 @@ Public Class ImpostazioniTest
         Esegui(Sub()
                    Dim Principale = Maschere.FrmMain
                    Dim Laterale = Principale.PanelLaterale.BackColor
-                   AltroPercorso(False, Sub(Servizio)
-                                            Imposta(Servizio, "",
-                                                    "4 Intestazione: Prima riga|Seconda riga",
-                                                    "",
-                                                    "5 Carattere Intestazione: DejaVu Sans|20|True|False|-65536|-16711936",
-                                                    "14 Sfondo Finestra Principale: Color [A=255, R=10, G=20, B=30]",
-                                                    "15 Sfondo Tabellone: -16776961",
-                                                    "(c) Qualador",
-                                                    "16 Sfondo Pannello Laterale: -65536")
-                                            CaricaImpostazioni("Tombola")
-                                        End Sub)
+                   CaricaDa("",
+                            "4 Intestazione: Prima riga|Seconda riga",
+                            "",
+                            "5 Carattere Intestazione: DejaVu Sans|20|True|False|-65536|-16711936",
+                            "14 Sfondo Finestra Principale: Color [A=255, R=10, G=20, B=30]",
+                            "15 Sfondo Tabellone: -16776961",
+                            "(c) Qualador",
+                            "16 Sfondo Pannello Laterale: -65536")
                    Assert.Empty(Visti)
                    Assert.Equal("Prima riga" & vbCr & "Seconda riga", MyMsg)
                    With Principale.LblIntestazione
@@ -48,10 +45,7 @@ Public Class ImpostazioniTest
         Esegui(Sub()
                    Dim Principale = Maschere.FrmMain
                    Dim Orologio = Principale.LblDataOra.Font
-                   AltroPercorso(False, Sub(Servizio)
-                                            Imposta(Servizio, "12 Carattere dei Comandi Testuali: DejaVu Sans|15|True|False|-65536|-16711936")
-                                            CaricaImpostazioni("Tombola")
-                                        End Sub)
+                   CaricaDa("12 Carattere dei Comandi Testuali: DejaVu Sans|15|True|False|-65536|-16711936")
                    Assert.Empty(Visti)
                    For Each Pulsante In Principale.PanelCmd.Controls.OfType(Of Button)()
                        Assert.Equal(15, Pulsante.Font.Size)
@@ -67,10 +61,7 @@ Public Class ImpostazioniTest
     Public Sub SmorfiaMancanteAvvisaERestaNonCaricata()
         Esegui(Sub()
                    Dim Principale = Maschere.FrmMain
-                   AltroPercorso(False, Sub(Servizio)
-                                            Imposta(Servizio, "2 Smorfia: Napoletana", "(c) Qualador")
-                                            CaricaImpostazioni("Tombola")
-                                        End Sub)
+                   CaricaDa("2 Smorfia: Napoletana", "(c) Qualador")
                    Assert.Equal({"CARICA IMPOSTAZIONI"}, Visti)
                    Assert.Equal("Smorfia non caricata", Principale.LblSmorfia.Text)
                    Assert.False(FlgSmorfia)

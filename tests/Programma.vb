@@ -73,10 +73,10 @@ Friend Module Programma
     End Sub
 
     ''' <summary>
-    ''' Runs Azione with MyPath on a new folder, whose Service folder it gets: empty, or with a copy
-    ''' of the shipped files.
+    ''' Runs Azione with MyPath on a new folder, whose Service folder is empty or holds a copy of the
+    ''' shipped files.
     ''' </summary>
-    Public Sub AltroPercorso(Copia As Boolean, Azione As Action(Of String))
+    Public Sub AltroPercorso(Copia As Boolean, Azione As Action)
         Dim Originale = MyPath
         MyPath = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         Dim Servizio = IO.Directory.CreateDirectory(IO.Path.Combine(MyPath, "Service")).FullName
@@ -84,16 +84,19 @@ Friend Module Programma
             IO.File.Copy(File, IO.Path.Combine(Servizio, IO.Path.GetFileName(File)))
         Next
         Try
-            Azione(Servizio)
+            Azione()
         Finally
             IO.Directory.Delete(MyPath, True)
             MyPath = Originale
         End Try
     End Sub
 
-    ''' <summary>Writes the lines, joined by CRLF, as the settings file in the Service folder.</summary>
-    Public Sub Imposta(Servizio As String, ParamArray Righe() As String)
-        IO.File.WriteAllText(IO.Path.Combine(Servizio, "TombolaSemplice.ini"), String.Join(vbCrLf, Righe))
+    ''' <summary>Runs CaricaImpostazioni on a settings file of these lines, joined by CRLF, alone in its folder.</summary>
+    Public Sub CaricaDa(ParamArray Righe() As String)
+        AltroPercorso(False, Sub()
+                                 IO.File.WriteAllText(IO.Path.Combine(MyPath, "Service", "TombolaSemplice.ini"), String.Join(vbCrLf, Righe))
+                                 CaricaImpostazioni("Tombola")
+                             End Sub)
     End Sub
 
     ''' <summary>Queues the answers to the next dialogs; a dialog with none is cancelled.</summary>
