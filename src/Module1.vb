@@ -228,7 +228,7 @@ Module Module1
                         Impostazione = Mid(Impostazione, Impostazione.IndexOf(": ") + 3, Impostazione.Length)
                         EstraiDatiCarattere(Impostazione, FrmMain.LblCelle)
                         'Applica Carattere
-                        Dim TmpStyle As Short = CShort(FrmMain.LblCelle.Font.Size)          'Estrai dati
+                        Dim TmpStyle As FontStyle = FrmMain.LblCelle.Font.Style             'Estrai dati
                         ' LblCelle acts as the template: its font and colours are copied to every
                         ' Label on the board.
                         For Each TmpCtrl As Object In FrmMain.Tabellone.Controls            'Scansiona controlli per trovare Label
@@ -393,6 +393,9 @@ Errore:
         TmpSave &= "11 Carattere Data e Ora: " & FrmMain.LblDataOra.Font.Name & "|" & CStr(Int(FrmMain.LblDataOra.Font.Size + 0.5)) & "|" & CStr(FrmMain.LblDataOra.Font.Bold) & "|" &
                                                  CStr(FrmMain.LblDataOra.Font.Italic) & "|" & CStr(FrmMain.LblDataOra.ForeColor.ToArgb) & "|" &
                                                  CStr(FrmMain.LblDataOra.BackColor.ToArgb) & vbCrLf                                               'Caratteri data/ora
+        TmpSave &= "12 Carattere dei Comandi Testuali: " & FrmMain.CmdAiuto.Font.Name & "|" & CStr(Int(FrmMain.CmdAiuto.Font.Size + 0.5)) & "|" & CStr(FrmMain.CmdAiuto.Font.Bold) & "|" &
+                                                       CStr(FrmMain.CmdAiuto.Font.Italic) & "|" & CStr(FrmMain.CmdAiuto.ForeColor.ToArgb) & "|" &
+                                                       CStr(FrmMain.CmdAiuto.BackColor.ToArgb) & vbCrLf                                               'Caratteri comandi testuali
         TmpSave &= "13 Carattere label by Qualador: " & FrmMain.LblBy.Font.Name & "|" & CStr(Int(FrmMain.LblBy.Font.Size + 0.5)) & "|" & CStr(FrmMain.LblBy.Font.Bold) & "|" &
                                                         CStr(FrmMain.LblBy.Font.Italic) & "|" & CStr(FrmMain.LblBy.ForeColor.ToArgb) & "|" &
                                                         CStr(FrmMain.LblBy.BackColor.ToArgb) & vbCrLf                                               'Caratteri label autore

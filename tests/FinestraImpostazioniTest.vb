@@ -53,10 +53,12 @@ Public Class FinestraImpostazioniTest
                                            Principale.LblIntestazione.Text = "Riga uno" & vbCr & "Riga due"
                                            Principale.LblIntestazione.Font = New Font(FontFamily.GenericSansSerif, 16, FontStyle.Bold Or FontStyle.Italic)
                                            Principale.Tabellone.BackColor = Color.Olive
+                                           Principale.CmdAiuto.ForeColor = Color.Maroon
                                            Finestra.SmorfiaNap.PerformClick()
                                            Finestra.Button19.PerformClick()
                                            Principale.LblIntestazione.Font = SystemFonts.DefaultFont
                                            Principale.Tabellone.BackColor = Color.White
+                                           Principale.CmdAiuto.ForeColor = Color.Black
                                            TmpSmorfia = Nothing
                                            CaricaImpostazioni("Tombola")
                                        End Sub)
@@ -66,6 +68,7 @@ Public Class FinestraImpostazioniTest
                    Assert.True(Principale.LblIntestazione.Font.Bold)
                    Assert.True(Principale.LblIntestazione.Font.Italic)
                    Assert.Equal(Color.Olive.ToArgb, Principale.Tabellone.BackColor.ToArgb)
+                   Assert.Equal(Color.Maroon.ToArgb, Principale.Button4.ForeColor.ToArgb)
                    Assert.Equal("- Smorfia Napoletana", TmpSmorfia(0))
                End Sub)
     End Sub

@@ -21,6 +21,7 @@ Public Class ImpostazioniTest
                             "4 Intestazione: Prima riga|Seconda riga",
                             "",
                             "5 Carattere Intestazione: DejaVu Sans|20|True|False|-65536|-16711936",
+                            "6 Carattere Tabellone: DejaVu Sans|15|True|False|-65536|-1",
                             "14 Sfondo Finestra Principale: Color [A=255, R=10, G=20, B=30]",
                             "15 Sfondo Tabellone: -16776961",
                             "(c) Qualador",
@@ -34,6 +35,9 @@ Public Class ImpostazioniTest
                        Assert.Equal(Color.Red.ToArgb, .ForeColor.ToArgb)
                        Assert.Equal(Color.Lime.ToArgb, .BackColor.ToArgb)
                    End With
+                   For Each Cella In Celle(Principale)
+                       Assert.Equal(FontStyle.Bold, Cella.Font.Style)
+                   Next
                    Assert.Equal(Color.FromArgb(10, 20, 30), Principale.BackColor)
                    Assert.Equal(Color.Blue.ToArgb, Principale.Tabellone.BackColor.ToArgb)
                    Assert.Equal(Laterale, Principale.PanelLaterale.BackColor)
