@@ -15,7 +15,7 @@ Public Class FrmSetup
             SmorfiaNap.Checked = True
         End If
     End Sub
-    Private Sub Button1_(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         FontDialog1.ShowColor = True
         FontDialog1.Font = FrmMain.LblCelle.Font
         FontDialog1.Color = FrmMain.LblCelle.ForeColor
@@ -35,7 +35,7 @@ Public Class FrmSetup
             FrmMain.LblCelle.ForeColor = FontDialog1.Color
         End If
     End Sub
-    Private Sub Button2_(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' The dialog starts from the current colour, so accepting without a change keeps it.
         ColorDialog1.Color = FrmMain.LblCelle.BackColor
         If Not ColorDialog1.ShowDialog() = DialogResult.Cancel Then
@@ -47,19 +47,19 @@ Public Class FrmSetup
             FrmMain.LblCelle.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button3_(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         ColorDialog1.Color = FrmMain.Tabellone.BackColor
         If Not ColorDialog1.ShowDialog = DialogResult.Cancel Then
             FrmMain.Tabellone.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button4_(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ColorDialog1.Color = FrmMain.BackColor
         If Not ColorDialog1.ShowDialog = DialogResult.Cancel Then
             FrmMain.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button5_(sender As Object, e As EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         FontDialog1.ShowColor = True
         FontDialog1.Font = FrmMain.LblIntestazione.Font
         FontDialog1.Color = FrmMain.LblIntestazione.ForeColor
@@ -68,13 +68,13 @@ Public Class FrmSetup
             FrmMain.LblIntestazione.ForeColor = FontDialog1.Color
         End If
     End Sub
-    Private Sub Button6_(sender As Object, e As EventArgs) Handles Button6.Click
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         ColorDialog1.Color = FrmMain.LblIntestazione.BackColor
         If Not ColorDialog1.ShowDialog() = DialogResult.Cancel Then
             FrmMain.LblIntestazione.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button7_(sender As Object, e As EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         Dim TmpTesta As String
         ' This form is TopMost, so it is hidden while the input box is open and shown again
         ' afterwards.
@@ -89,7 +89,7 @@ Public Class FrmSetup
         End If
         Me.Show()
     End Sub
-    Private Sub Button8_(sender As Object, e As EventArgs) Handles Button8.Click
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         FontDialog1.ShowColor = True
         FontDialog1.Font = FrmMain.LblNumEst.Font
         FontDialog1.Color = FrmMain.LblNumEst.ForeColor
@@ -98,13 +98,13 @@ Public Class FrmSetup
             FrmMain.LblNumEst.ForeColor = FontDialog1.Color
         End If
     End Sub
-    Private Sub Button9_(sender As Object, e As EventArgs) Handles Button9.Click
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         ColorDialog1.Color = FrmMain.LblNumEst.BackColor
         If Not ColorDialog1.ShowDialog = DialogResult.Cancel Then
             FrmMain.LblNumEst.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button10_(sender As Object, e As EventArgs) Handles Button10.Click
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         FontDialog1.ShowColor = True
         FontDialog1.Font = FrmMain.TxtSeqNum.Font
         FontDialog1.Color = FrmMain.TxtSeqNum.ForeColor
@@ -113,13 +113,13 @@ Public Class FrmSetup
             FrmMain.TxtSeqNum.ForeColor = FontDialog1.Color
         End If
     End Sub
-    Private Sub Button11_(sender As Object, e As EventArgs) Handles Button11.Click
+    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         ColorDialog1.Color = FrmMain.TxtSeqNum.BackColor
         If Not ColorDialog1.ShowDialog() = DialogResult.Cancel Then
             FrmMain.TxtSeqNum.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button12_(sender As Object, e As EventArgs) Handles Button12.Click
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         FontDialog1.ShowColor = True
         FontDialog1.Font = FrmMain.LblTotNum.Font
         FontDialog1.Color = FrmMain.LblTotNum.ForeColor
@@ -128,13 +128,13 @@ Public Class FrmSetup
             FrmMain.LblTotNum.ForeColor = FontDialog1.Color
         End If
     End Sub
-    Private Sub Button13_(sender As Object, e As EventArgs) Handles Button13.Click
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
         ColorDialog1.Color = FrmMain.LblTotNum.BackColor
         If Not ColorDialog1.ShowDialog = DialogResult.Cancel Then
             FrmMain.LblTotNum.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button14_(sender As Object, e As EventArgs) Handles Button14.Click
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         FontDialog1.ShowColor = True
         FontDialog1.Font = FrmMain.LblDataOra.Font
         FontDialog1.Color = FrmMain.LblDataOra.ForeColor
@@ -143,7 +143,7 @@ Public Class FrmSetup
             FrmMain.LblDataOra.ForeColor = FontDialog1.Color
         End If
     End Sub
-    Private Sub Button15_(sender As Object, e As EventArgs) Handles Button15.Click
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         ColorDialog1.Color = FrmMain.LblDataOra.BackColor
         If Not ColorDialog1.ShowDialog = DialogResult.Cancel Then
             FrmMain.LblDataOra.BackColor = ColorDialog1.Color
@@ -164,11 +164,11 @@ Public Class FrmSetup
             FrmMain.LblSmorfia.BackColor = ColorDialog1.Color
         End If
     End Sub
-    Private Sub Button19_(sender As Object, e As EventArgs) Handles Button19.Click
+    Private Sub Button19_Click(sender As Object, e As EventArgs) Handles Button19.Click
         ' Saving happens only here. Closing with Button20 does not save.
         Call SalvaImpostazioni("Tombola")
     End Sub
-    Private Sub Button20_(sender As Object, e As EventArgs) Handles Button20.Click
+    Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
         Me.Close()
     End Sub
 
