@@ -318,7 +318,7 @@ L0:
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAiuto.Click                           'Carica l'help
+    Private Sub CmdAiuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAiuto.Click                           'Carica l'help
         FrmHelp.Show()
     End Sub
 
