@@ -2,7 +2,6 @@ Public Class FrmMain
 #Region "DICHIARAZIONE VARIABILI PRIVATE"
     Private FlgChiudi As Boolean                                                             'Dichiaro l'oggetto per chiudere il programma
     Private FlgRip As Boolean                                                                'Dichiaro l'oggetto per gestire la ripetizione dell'evento Paint durante il caricamento della Form1
-    Private TmpStr As String                                                                 'Dichiaro l'oggetto usato come variabile temporanea per gestire le stringhe
 
 #End Region
 
@@ -87,7 +86,6 @@ Public Class FrmMain
         Dim objCtr As Object
         Dim intX As Integer = 15
         Dim intY As Integer = 15
-        Dim strTmp As String
         For Each objCtr In Tabellone.Controls
             If TypeOf objCtr Is Label Then
                 ' Only the first matching Case runs, so tags 31 and 61 take the extra 10 px row
@@ -107,7 +105,6 @@ Public Class FrmMain
                 ' tag order, 1 to 90.
                 objCtr.location = New Point(intX, intY)
                 objCtr.size = New Size(ClientAreaWidth, ClientAreaHeight)
-                strTmp = objCtr.Font.Name
                 ' LblCelle is a hidden label used only as a font template for the board cells.
                 objCtr.font = LblCelle.Font
                 intX = intX + ClientAreaWidth
