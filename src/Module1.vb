@@ -119,8 +119,6 @@ Module Module1
         On Error GoTo Errore
         Dim LineaString As String = ""
         Dim Impostazione As String = ""
-        ' Index into TmpImpo, kept alongside the For Each loop.
-        Dim Scan As Short = 0
         Dim Scelta As Short
 
         'Variabile FLAG Caricamento Smorfia
@@ -142,7 +140,7 @@ Module Module1
         For Each TmpLineaString In TmpImpo
 
             'Leggi Singola linea del File INI
-            Impostazione = TmpImpo(Scan)
+            Impostazione = TmpLineaString
 
             'Salta linea vuota
             If Impostazione = "" Then
@@ -337,9 +335,6 @@ Module Module1
 
                 End Select
             End If
-            ' Scan indexes TmpImpo in step with the For Each, including blank lines, so it must be
-            ' incremented on every pass.
-            Scan += 1
         Next
 
         'Esci senza errori
